@@ -167,8 +167,8 @@ Public Class Form1
             MessageBox.Show("あ～～～美味しかった♪")
             MessageBox.Show("SCORE：" & Label3.Text & "です。" & "つぎはどれだけ飲めるのか！？ ")
             Label2.Text = 0.0
-            ' With TIME back at 0, the next start counts up unless a score-attack entry is
-            ' selected again.
+            ' The next start applies the selected entry again, which sets TIME back for a score
+            ' attack.
             TIME = 0
 
             Button2.Visible = True
@@ -185,6 +185,8 @@ Public Class Form1
         ' A bad click leaves the box visible and scores nothing, so it can be clicked again after
         ' the pop-ups.
         If F1 = 2 Or F1 = 5 Or F1 = 6 Or F1 = 9 Or F1 = 1 Then
+            Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
+
             ' Timer1 keeps ticking while these modal boxes are open, so the clock runs on through
             ' every box the player dismisses.
             MessageBox.Show("ｇｙああああああああ！！！！！！まずい！！！！！")
@@ -246,8 +248,9 @@ Public Class Form1
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         If F1 = 2 Or F1 = 4 Or F1 = 6 Or F1 = 7 Or F1 = 10 Then
-            ' The 0.369 goes onto Label2 before the pop-ups, whichever way the clock is counting.
-            Label2.Text = CDbl(Label2.Text) + 0.369
+            ' The 0.369 goes onto Label2 before the pop-ups, always against the player: up when the
+            ' clock counts up, down when it counts down.
+            Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
 
             MessageBox.Show("ｇｙああああああああ！！！！！！まずい！！！！！")
             MessageBox.Show("まずい！！！まずい！！！まずい！！！！！")
@@ -301,7 +304,7 @@ Public Class Form1
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         If F1 = 2 Or F1 = 3 Or F1 = 4 Or F1 = 5 Or F1 = 9 Or F1 = 10 Then
-            Label2.Text = CDbl(Label2.Text) + 0.369
+            Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
 
             MessageBox.Show("ｇｙああああああああ！！！！！！まずい！！！！！")
             MessageBox.Show("まずい！！！まずい！！！まずい！！！！！")
@@ -355,7 +358,7 @@ Public Class Form1
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
         If F1 = 3 Or F1 = 4 Or F1 = 9 Or F1 = 10 Then
-            Label2.Text = CDbl(Label2.Text) + 0.369
+            Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
 
             MessageBox.Show("ｇｙああああああああ！！！！！！まずい！！！！！")
             MessageBox.Show("まずい！！！まずい！！！まずい！！！！！")
@@ -409,7 +412,7 @@ Public Class Form1
 
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
         If F1 = 1 Or F1 = 3 Or F1 = 5 Or F1 = 6 Or F1 = 9 Or F1 = 10 Then
-            Label2.Text = CDbl(Label2.Text) + 0.369
+            Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
 
             MessageBox.Show("ｇｙああああああああ！！！！！！まずい！！！！！")
             MessageBox.Show("まずい！！！まずい！！！まずい！！！！！")
@@ -462,6 +465,11 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' A new round starts from no points and a clock at 0, and the selected entry is applied
+        ' again, since picking the same entry once more raises no SelectedIndexChanged.
+        Label2.Text = 0.0
+        Label3.Text = 0
+        ComboBox1_SelectedIndexChanged(ComboBox1, e)
         ' Endless leaves Timer1 stopped, so no end check runs and Label2 stays still. The round
         ' ends only through Button3.
         If ComboBox1.Text = "エンドラス" Then
@@ -505,8 +513,8 @@ Public Class Form1
 
         End If
 
-        ' Sets no TIME, so the previous value stays. It is never read here, because Button2 does
-        ' not start Timer1 for this entry.
+        ' Sets no TIME, so the previous value stays. Only a bad bottle's penalty reads it here,
+        ' because Button2 does not start Timer1 for this entry.
         If ComboBox1.Text = "エンドラス" Then
             SCORE = 999999
             Label6.Text = (SCORE)
@@ -561,8 +569,8 @@ Public Class Form1
 
 
     ''' <summary>
-    ''' Give-up stops the clock and restores the menu. Label2 and Label3 are left as they are, and
-    ''' Label6 shows 0 until a mode is picked again.
+    ''' Give-up stops the clock and restores the menu. Label2 and Label3 are left as they are until
+    ''' the next start clears them, and Label6 shows 0 until a mode is picked or a round starts.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Timer1.Stop()

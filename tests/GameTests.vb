@@ -186,7 +186,7 @@ Public Class GameTests
         Drink(1)
         Assert.Equal(5 * 43, boxes.Count)
         Assert.True(C("PictureBox1").Visible)
-        Assert.Equal(4 * 0.369, Clock(), 6)
+        Assert.Equal(5 * 0.369, Clock(), 6)
     End Sub
 
     <Fact>
@@ -204,8 +204,7 @@ Public Class GameTests
     End Sub
 
     <Fact>
-    Public Sub ScoreAttackEndsBelowOneSecondAndTheNextRoundCountsUp()
-        Choose("タイムアタック最上級")
+    Public Sub ScoreAttackEndsBelowOneSecondAndTheSameModeStartsAgain()
         Choose("スコアアタック上級")
         Click("Button2")
         C("Label2").Text = "1.1"
@@ -218,12 +217,13 @@ Public Class GameTests
         Assert.False(Pump(Function() Clock() <> 0, 300))
 
         Click("Button2")
-        Assert.True(Pump(Function() Clock() >= 0.2))
+        Assert.True(Pump(Function() Clock() < 10))
+        Assert.True(Clock() > 9)
         Assert.Equal(3, boxes.Count)
     End Sub
 
     <Fact>
-    Public Sub GivingUpStopsTheClockAndKeepsThePoints()
+    Public Sub GivingUpStopsTheClockAndKeepsThePointsUntilTheNextRound()
         Choose("タイムアタック初級")
         Click("Button2")
         Drink(1)
@@ -234,6 +234,10 @@ Public Class GameTests
         Dim stopped = Clock()
         Assert.False(Pump(Function() Clock() <> stopped, 300))
         Assert.NotEqual(0, stopped)
+
+        Click("Button2")
+        Assert.Equal({"3000", "0"}, {C("Label6").Text, C("Label3").Text})
+        Assert.True(Clock() < stopped)
     End Sub
 
     <Fact>
