@@ -10,7 +10,7 @@ Public Class Form1
     ''' a good-looking bottle will be penalized. Before the first refill it is 0, which no handler
     ''' lists, so every box scores as good.
     ''' </summary>
-    Dim F1 As Integer
+    Dim PATTERN As Integer
     ''' <summary>
     ''' Target points for the counting-up modes, only read when TIME is 0. It stays 0 until a mode
     ''' is picked, so the first tick then finds 0 &gt;= 0 and ends the round.
@@ -27,7 +27,7 @@ Public Class Form1
 
         ' Next(11) returns 0 through 10 inclusive, one per layout below. 0 and 8 both give all
         ' MILK, so an all-good table comes up 2 times in 11.
-        F1 = New Random().Next(11)
+        PATTERN = New Random().Next(11)
         ' Refill is the only place boxes are shown again, including bad ones left standing from
         ' the last layout.
         PictureBox1.Visible = True
@@ -36,7 +36,7 @@ Public Class Form1
         PictureBox4.Visible = True
         PictureBox5.Visible = True
 
-        If F1 = 0 Then
+        If PATTERN = 0 Then
             PictureBox1.BackgroundImage = My.Resources.MILK
             PictureBox2.BackgroundImage = My.Resources.MILK
             PictureBox3.BackgroundImage = My.Resources.MILK
@@ -44,7 +44,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK
         End If
 
-        If F1 = 1 Then
+        If PATTERN = 1 Then
             PictureBox1.BackgroundImage = My.Resources.MILK1
             PictureBox2.BackgroundImage = My.Resources.MILK
             PictureBox3.BackgroundImage = My.Resources.MILK
@@ -52,7 +52,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK1
         End If
 
-        If F1 = 2 Then
+        If PATTERN = 2 Then
             PictureBox1.BackgroundImage = My.Resources.MILK1
             PictureBox2.BackgroundImage = My.Resources.MILK1
             PictureBox3.BackgroundImage = My.Resources.MILK1
@@ -60,7 +60,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK
         End If
 
-        If F1 = 3 Then
+        If PATTERN = 3 Then
             PictureBox1.BackgroundImage = My.Resources.MILK
             PictureBox2.BackgroundImage = My.Resources.MILK1
             PictureBox3.BackgroundImage = My.Resources.MILK
@@ -68,7 +68,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK1
         End If
 
-        If F1 = 4 Then
+        If PATTERN = 4 Then
             PictureBox1.BackgroundImage = My.Resources.MILK
             PictureBox2.BackgroundImage = My.Resources.MILK1
             PictureBox3.BackgroundImage = My.Resources.MILK1
@@ -76,7 +76,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK
         End If
 
-        If F1 = 5 Then
+        If PATTERN = 5 Then
             PictureBox1.BackgroundImage = My.Resources.MILK1
             PictureBox2.BackgroundImage = My.Resources.MILK1
             PictureBox3.BackgroundImage = My.Resources.MILK
@@ -84,7 +84,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK1
         End If
 
-        If F1 = 6 Then
+        If PATTERN = 6 Then
             PictureBox1.BackgroundImage = My.Resources.MILK1
             PictureBox2.BackgroundImage = My.Resources.MILK
             PictureBox3.BackgroundImage = My.Resources.MILK1
@@ -92,7 +92,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK1
         End If
 
-        If F1 = 7 Then
+        If PATTERN = 7 Then
             PictureBox1.BackgroundImage = My.Resources.MILK
             PictureBox2.BackgroundImage = My.Resources.MILK
             PictureBox3.BackgroundImage = My.Resources.MILK1
@@ -100,7 +100,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK
         End If
 
-        If F1 = 8 Then
+        If PATTERN = 8 Then
             PictureBox1.BackgroundImage = My.Resources.MILK
             PictureBox2.BackgroundImage = My.Resources.MILK
             PictureBox3.BackgroundImage = My.Resources.MILK
@@ -108,7 +108,7 @@ Public Class Form1
             PictureBox5.BackgroundImage = My.Resources.MILK
         End If
 
-        If F1 = 9 Then
+        If PATTERN = 9 Then
             PictureBox1.BackgroundImage = My.Resources.MILK1
             PictureBox2.BackgroundImage = My.Resources.MILK1
             PictureBox3.BackgroundImage = My.Resources.MILK
@@ -118,7 +118,7 @@ Public Class Form1
 
         ' Here PictureBox1 is the only good box and gets MILK11, and its click pays 1000 instead
         ' of 100.
-        If F1 = 10 Then
+        If PATTERN = 10 Then
             PictureBox1.BackgroundImage = My.Resources.MILK11
             PictureBox2.BackgroundImage = My.Resources.MILK1
             PictureBox3.BackgroundImage = My.Resources.MILK1
@@ -184,7 +184,7 @@ Public Class Form1
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         ' A bad click leaves the box visible and scores nothing, so it can be clicked again after
         ' the pop-ups.
-        If F1 = 2 Or F1 = 5 Or F1 = 6 Or F1 = 9 Or F1 = 1 Then
+        If PATTERN = 2 Or PATTERN = 5 Or PATTERN = 6 Or PATTERN = 9 Or PATTERN = 1 Then
             Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
 
             ' Timer1 keeps ticking while these modal boxes are open, so the clock runs on through
@@ -240,14 +240,14 @@ Public Class Form1
 
         ' This runs after the If/Else above. Since 10 is not in this box's bad list, the Else has
         ' already added 100, for 1000 in total.
-        If F1 = 10 Then
+        If PATTERN = 10 Then
             Label3.Text = CDbl(Label3.Text) + 900
         End If
 
     End Sub
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
-        If F1 = 2 Or F1 = 4 Or F1 = 6 Or F1 = 7 Or F1 = 10 Then
+        If PATTERN = 2 Or PATTERN = 4 Or PATTERN = 6 Or PATTERN = 7 Or PATTERN = 10 Then
             ' The 0.369 goes onto Label2 before the pop-ups, always against the player: up when the
             ' clock counts up, down when it counts down.
             Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
@@ -303,7 +303,7 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
-        If F1 = 2 Or F1 = 3 Or F1 = 4 Or F1 = 5 Or F1 = 9 Or F1 = 10 Then
+        If PATTERN = 2 Or PATTERN = 3 Or PATTERN = 4 Or PATTERN = 5 Or PATTERN = 9 Or PATTERN = 10 Then
             Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
 
             MessageBox.Show("ｇｙああああああああ！！！！！！まずい！！！！！")
@@ -357,7 +357,7 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
-        If F1 = 3 Or F1 = 4 Or F1 = 9 Or F1 = 10 Then
+        If PATTERN = 3 Or PATTERN = 4 Or PATTERN = 9 Or PATTERN = 10 Then
             Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
 
             MessageBox.Show("ｇｙああああああああ！！！！！！まずい！！！！！")
@@ -411,7 +411,7 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
-        If F1 = 1 Or F1 = 3 Or F1 = 5 Or F1 = 6 Or F1 = 9 Or F1 = 10 Then
+        If PATTERN = 1 Or PATTERN = 3 Or PATTERN = 5 Or PATTERN = 6 Or PATTERN = 9 Or PATTERN = 10 Then
             Label2.Text = CDbl(Label2.Text) + If(TIME = 1, -0.369, 0.369)
 
             MessageBox.Show("ｇｙああああああああ！！！！！！まずい！！！！！")

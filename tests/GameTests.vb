@@ -49,7 +49,7 @@ Public Class GameTests
     End Function
 
     Private Function Layout() As Integer
-        Return GetType(WindowsApplication1.Form1).GetField("F1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
+        Return GetType(WindowsApplication1.Form1).GetField("PATTERN", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
     End Function
 
     Private Sub Click(button As String)
